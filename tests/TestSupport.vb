@@ -1,0 +1,84 @@
+Imports System.Threading
+
+''' <summary>
+''' Starts the program's main form once for all tests, on the test thread (the runner is given
+''' --workers=0), with a device list saved before the start.
+''' </summary>
+<SetUpFixture>
+Public Class ProgramStart
+    Public Shared ReadOnly SavedDevices As String() = {"7 I/O device", "9 Temperature sensor"}
+
+    <OneTimeSetUp>
+    Public Sub StartProgram()
+        IO.File.WriteAllLines(MainForm.listDevice_file, SavedDevices)
+        Ui.Main.Show()
+    End Sub
+End Class
+
+Public Module Ui
+    Public ReadOnly Property Main As MainForm
+        Get
+            Return Program.MyProject.Forms.MainForm
+        End Get
+    End Property
+
+    ''' <summary>Pumps the window messages until the condition holds; fails after timeoutMs.</summary>
+    Public Sub WaitFor(ByVal condition As Func(Of Boolean), ByVal what As String, Optional ByVal timeoutMs As Integer = 3000)
+        Dim watch As Stopwatch = Stopwatch.StartNew()
+        While Not condition()
+            If watch.ElapsedMilliseconds > timeoutMs Then Assert.Fail("Timed out waiting for " & what)
+            Application.DoEvents()
+            Thread.Sleep(5)
+        End While
+    End Sub
+
+    ''' <summary>Pumps the window messages for the given time.</summary>
+    Public Sub Pump(ByVal ms As Integer)
+        Dim watch As Stopwatch = Stopwatch.StartNew()
+        While watch.ElapsedMilliseconds < ms
+            Application.DoEvents()
+            Thread.Sleep(5)
+        End While
+    End Sub
+
+    Public Function OpenForm(ByVal name As String) As Form
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.Name = name AndAlso f.Visible Then Return f
+        Next
+        Return Nothing
+    End Function
+End Module
+
+''' <summary>
+''' Answers the next modal message box with the button of the given result, from a timer started
+''' before the click that shows the box, and keeps the box's caption.
+''' </summary>
+Public Class MessageBoxAnswer
+    Private WithEvents tmr As New System.Windows.Forms.Timer With {.Interval = 20}
+    Private ReadOnly result As DialogResult
+    Public Caption As String
+
+    Public Sub New(ByVal answer As DialogResult)
+        result = answer
+        tmr.Start()
+    End Sub
+
+    Private Sub tmr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmr.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                tmr.Stop()
+                Caption = f.Text
+                Dim choice As IButtonControl = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = result)
+                If choice Is Nothing Then choice = f.AcceptButton
+                choice.PerformClick()
+                Return
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Waits until the box was answered and returns its caption.</summary>
+    Public Function Answered() As String
+        WaitFor(Function() Caption IsNot Nothing, "a message box")
+        Return Caption
+    End Function
+End Class

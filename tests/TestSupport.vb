@@ -41,22 +41,35 @@ Public Module Ui
         End While
     End Sub
 
-    Public Function OpenForm(ByVal name As String) As Form
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.Name = name AndAlso f.Visible Then Return f
-        Next
-        Return Nothing
-    End Function
+    ''' <summary>Waits until no request waits for its answer or for its resend.</summary>
+    Public Sub WaitIdle()
+        Pump(20)
+        WaitFor(Function() Not Main.timeout_data.Enabled AndAlso Not Main.Delay_ReRequest.Enabled, "the answer window")
+    End Sub
+
+    ''' <summary>A click on the line of the device list, as the user makes it.</summary>
+    Public Sub Connect(ByVal line As String)
+        WaitIdle()
+        Main.lstDevice.SelectedItem = line
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.lstDevice, {EventArgs.Empty})
+        WaitIdle()
+    End Sub
+
+    ''' <summary>A click on a button, then the answer window.</summary>
+    Public Sub Click(ByVal button As Button)
+        button.PerformClick()
+        WaitIdle()
+    End Sub
 End Module
 
 ''' <summary>
 ''' Answers the next modal message box with the button of the given result, from a timer started
-''' before the click that shows the box, and keeps the box's caption.
+''' before the click that shows the box, and keeps the box's message.
 ''' </summary>
 Public Class MessageBoxAnswer
     Private WithEvents tmr As New System.Windows.Forms.Timer With {.Interval = 20}
     Private ReadOnly result As DialogResult
-    Public Caption As String
+    Public Message As String
 
     Public Sub New(ByVal answer As DialogResult)
         result = answer
@@ -67,7 +80,7 @@ Public Class MessageBoxAnswer
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
                 tmr.Stop()
-                Caption = f.Text
+                Message = CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
                 Dim choice As IButtonControl = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = result)
                 If choice Is Nothing Then choice = f.AcceptButton
                 choice.PerformClick()
@@ -76,9 +89,9 @@ Public Class MessageBoxAnswer
         Next
     End Sub
 
-    ''' <summary>Waits until the box was answered and returns its caption.</summary>
+    ''' <summary>Waits until the box was answered and returns its message.</summary>
     Public Function Answered() As String
-        WaitFor(Function() Caption IsNot Nothing, "a message box")
-        Return Caption
+        WaitFor(Function() Message IsNot Nothing, "a message box")
+        Return Message
     End Function
 End Class

@@ -12,8 +12,12 @@ Partial Public Class MainForm
 
     Public Shared ricbuffer(11) As Byte
     Public Shared is_first_request_without_answer As Boolean = True
+    Private loaded As Boolean
 
     Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono raises Load again whenever ShowInTaskbar recreates the window; the start runs once.
+        If loaded Then Return
+        loaded = True
         'Assegno la velocità di timeout
         If My.Settings.set_high_priority Then System.Diagnostics.Process.GetCurrentProcess.PriorityClass = Diagnostics.ProcessPriorityClass.RealTime
         timeout_data.Interval = My.Settings.delay_operation

@@ -213,8 +213,9 @@ Public Class Utility_class
     End Sub
 
     Public Shared Sub Mainform_show(ByRef view As Boolean)
-        MainForm.Visible = view
+        ' ShowInTaskbar recreates the window under Mono, which shows it again unless it is set first.
         MainForm.ShowInTaskbar = view
+        MainForm.Visible = view
         ' Disable_all runs and Active_address is reset on both show and hide.
         MainForm.Disable_all()
         MainForm.Active_address = 0

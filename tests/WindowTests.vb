@@ -15,6 +15,14 @@ Public Class WindowTests
     End Sub
 
     <Test>
+    Public Sub Settings_saved_at_the_exit_keep_the_values_left_at_their_default()
+        Program.Settings.Save()
+        Program.Settings.Reload()
+        Assert.AreEqual("COM1", Program.Settings.COM_port_imp)
+        Assert.IsTrue(Program.Settings.AutoOpenCom)
+    End Sub
+
+    <Test>
     Public Sub Statistics_show_the_counters_and_follow_their_change()
         MainForm.operation_count = 5
         MainForm.error_packet_count = 2
@@ -37,10 +45,13 @@ Public Class WindowTests
 
     <Test>
     Public Sub Riduci_ad_icona_hides_the_window_behind_the_tray_icon()
+        File.Delete(MainForm.log_file)
         Main.MinimizzaToolStripMenuItem.PerformClick()
         Assert.IsFalse(Main.Visible)
         Assert.IsTrue(Main.NotifyIcon1.Visible)
         Mainform_show(True)
+        Assert.IsTrue(Main.Visible)
+        Assert.IsFalse(File.Exists(MainForm.log_file) AndAlso File.ReadAllText(MainForm.log_file).Contains("Avviamento"), "the start runs once")
     End Sub
 
     <Test>

@@ -132,8 +132,10 @@ Partial Public Class MainForm
                         ' open. In automatic mode the client gets the reply instead.
                         If test_open_form("Registri_HL") And tcp_net_connected = False Then
                             If imp_value_1 = 82 Then
-                                Registri_HL.tmrUpdate.Start()
+                                ' The update starts once the box is closed: under Mono neither the
+                                ' disabled form's button nor this timer's next tick answers before.
                                 MsgBox("Reset effettuato.", MsgBoxStyle.Information, "Operazione eseguita")
+                                Registri_HL.tmrUpdate.Start()
                             End If
                         End If
                         ' The answer is only a confirmation when imp_value_1 is 82. imp_value_2

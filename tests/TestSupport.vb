@@ -67,7 +67,7 @@ End Module
 ''' before the click that shows the box, and keeps the box's message.
 ''' </summary>
 Public Class MessageBoxAnswer
-    Private WithEvents tmr As New System.Windows.Forms.Timer With {.Interval = 20}
+    Private WithEvents tmr As New System.Windows.Forms.Timer With {.Interval = 300}
     Private ReadOnly result As DialogResult
     Public Message As String
 

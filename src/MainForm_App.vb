@@ -22,7 +22,7 @@ Partial Public Class MainForm
         If My.Settings.set_high_priority Then System.Diagnostics.Process.GetCurrentProcess.PriorityClass = Diagnostics.ProcessPriorityClass.RealTime
         timeout_data.Interval = My.Settings.delay_operation
         Delay_ReRequest.Interval = My.Settings.delay_repeat
-        If My.Settings.auto_minimize Then MinimizzaToolStripMenuItem.PerformClick()
+        If My.Settings.auto_minimize Then BeginInvoke(New MethodInvoker(AddressOf MinimizzaToolStripMenuItem.PerformClick))
         'apro il file di log
         write_eventlog("Avviamento programma BeldeRo Controller")
 
@@ -54,7 +54,7 @@ Partial Public Class MainForm
         ' not already active.
         If My.Settings.AutoSearch And Not My.Settings.TCP_auto_start Then
             If Not correct_activation Then OpenComm()
-            SearchForm.Show()
+            BeginInvoke(New MethodInvoker(AddressOf SearchForm.Show))
         End If
 
     End Sub

@@ -81,7 +81,8 @@ Public Class MessageBoxAnswer
             If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
                 tmr.Stop()
                 Message = CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
-                Dim choice As IButtonControl = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = result)
+                ' A button is found by its text: under Mono the No button carries the result Cancel.
+                Dim choice As IButtonControl = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = result.ToString())
                 If choice Is Nothing Then choice = f.AcceptButton
                 choice.PerformClick()
                 Return

@@ -15,6 +15,21 @@ Public Class WindowTests
     End Sub
 
     <Test>
+    Public Sub Settings_No_to_the_master_address_question_shows_the_saved_values_again()
+        Main.ImpostazioniToolStripMenuItem.PerformClick()
+        Dim imp As ImpForm = Program.MyProject.Forms.ImpForm
+        imp.nupMaster.Value = 7
+        imp.nupPortImp.Value = 5200
+        Dim answer As New MessageBoxAnswer(DialogResult.No)
+        imp.btnOk.PerformClick()
+        StringAssert.StartsWith("Cambiando l'indirizzo Master", answer.Answered())
+        Assert.IsTrue(imp.Visible)
+        Assert.AreEqual(1, imp.nupMaster.Value)
+        Assert.AreEqual(5100, imp.nupPortImp.Value)
+        imp.btnAnnulla.PerformClick()
+    End Sub
+
+    <Test>
     Public Sub Settings_saved_at_the_exit_keep_the_values_left_at_their_default()
         Program.Settings.Save()
         Program.Settings.Reload()

@@ -27,6 +27,7 @@ Partial Public Class MainForm
             sending = False
         Catch
             send_error()
+            serialPort.RtsEnable = False
         End Try
     End Sub
     ''' <summary>

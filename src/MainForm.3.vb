@@ -60,7 +60,7 @@ Partial Public Class MainForm
             Dim decoded_packet() As String = Received_text.Split("#"c) 'rompe il messaggio nei componenti
             ' verifica password
             If My.Settings.pswMB = "" Or decoded_packet(0) = My.Settings.pswMB Then
-                If My.Settings.pswMB <> "" Then Received_text = decoded_packet(1) 'rimuove la password
+                If My.Settings.pswMB <> "" Then Received_text = Received_text.Substring(Math.Min(decoded_packet(0).Length + 1, Received_text.Length)) 'rimuove la password
                 decode_net_data(Received_text) 'esegue le istruzioni del messaggio
                 tmr_net_data.Start()
                 tmr_net_status.Start()
@@ -195,11 +195,14 @@ Partial Public Class MainForm
         code_packet_to_send(Active_address, 26, 10, Convert.ToByte(nupCameraMemIndex.Value)) 'richiama posizione
     End Sub
 
-    Private Sub tmrRoutine_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrRoutine.Tick
-        Dim myTIme As Date = TimeOfDay()
+    Private stat_day As Date = Today
 
-        'se ho raggiunto il time dedicato
-        If Val(myTIme.Hour) = 0 And Val(TimeOfDay.Minute) = 0 And Val(TimeOfDay.Second) = 0 Then
+    Private Sub tmrRoutine_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrRoutine.Tick
+        Dim myTIme As Date = Today
+
+        'se è cominciato un nuovo giorno (mezzanotte passata)
+        If myTIme <> stat_day Then
+            stat_day = myTIme
             If My.Settings.daily_stat = True Then
                 write_eventlog("Statistiche giorno precedente: Operazioni totali " & operation_count & _
                                ", Esito positivo " & correct_packet_count & _

@@ -47,6 +47,7 @@ Partial Public Class MainForm
                 lstDevice.Items.Add(sr.ReadLine())
                 lblDisFoundValue.Text = Val(lblDisFoundValue.Text) + 1
             End While
+            sr.Close()
 
         End If
 
@@ -61,12 +62,14 @@ Partial Public Class MainForm
 
     Public Sub serialPort_DataReceived(ByVal sender As System.Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles serialPort.DataReceived
         ' DataReceived runs on a worker thread, so the packet handling is marshalled to the UI
-        ' thread with Invoke. Invoke blocks until riceve_procedure returns, because that method
-        ' writes to controls and shared state.
-        MyBase.Invoke(New myDelegate(AddressOf Me.riceve_procedure))
+        ' thread, because riceve_procedure writes to controls and shared state. BeginInvoke does
+        ' not wait for it: Close on the UI thread waits for this handler to return.
+        MyBase.BeginInvoke(New myDelegate(AddressOf Me.riceve_procedure))
     End Sub
 
     Sub riceve_procedure()
+        ' The port may have been closed since the packet arrived.
+        If Not serialPort.IsOpen Then Return
         ' Only indices 0 to 10 are cleared and filled. Any byte that Read does not supply stays
         ' zero instead of keeping data from the previous packet.
         Array.Clear(ricbuffer, 0, 11)

@@ -21,6 +21,7 @@ Namespace Global.System.IO.Ports
 
         Private opened As Boolean
         Private ReadOnly received As New List(Of Byte)
+        Private ReadOnly raising As New Object
 
         Public ReadOnly Property IsOpen As Boolean
             Get
@@ -34,11 +35,20 @@ Namespace Global.System.IO.Ports
             opened = True
         End Sub
 
+        ''' <summary>
+        ''' Like the real port, Close waits until a DataReceived handler that runs has returned. Where
+        ''' it has not returned in 5 s (the real port waits for ever), the port stays open and Close throws.
+        ''' </summary>
         Public Sub Close()
-            opened = False
-            SyncLock received
-                received.Clear()
-            End SyncLock
+            If Not Monitor.TryEnter(raising, 5000) Then Throw New IO.IOException("The DataReceived handler did not return.")
+            Try
+                opened = False
+                SyncLock received
+                    received.Clear()
+                End SyncLock
+            Finally
+                Monitor.Exit(raising)
+            End Try
         End Sub
 
         Public Sub Write(ByVal buffer As Byte(), ByVal offset As Integer, ByVal count As Integer)
@@ -54,13 +64,15 @@ Namespace Global.System.IO.Ports
         Private Sub Receive(ByVal answer As Byte())
             Thread.Sleep(2)
             Dim ready As Boolean
-            SyncLock received
-                If Not opened Then Return
-                received.AddRange(answer)
-                ready = received.Count >= ReceivedBytesThreshold
+            SyncLock raising
+                SyncLock received
+                    If Not opened Then Return
+                    received.AddRange(answer)
+                    ready = received.Count >= ReceivedBytesThreshold
+                End SyncLock
+                ' The event args of the real port have no public constructor; the program never reads them.
+                If ready Then RaiseEvent DataReceived(Me, Nothing)
             End SyncLock
-            ' The event args of the real port have no public constructor; the program never reads them.
-            If ready Then RaiseEvent DataReceived(Me, Nothing)
         End Sub
 
         Public Function Read(ByVal buffer As Byte(), ByVal offset As Integer, ByVal count As Integer) As Integer

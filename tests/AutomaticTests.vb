@@ -67,6 +67,7 @@ Public Class AutomaticTests
         Program.Settings.pswMB = "segreto"
         Try
             Assert.AreEqual("PRESENCE_ 3_ 77_OK", Ask("segreto#PRESENCE_3"))
+            Assert.AreEqual("COMMAND_ERROR", Ask("segreto"))
             Assert.IsNull(Ask("sbagliata#PRESENCE_3"))
             Assert.AreEqual("Autenticazione fallita!", Main.lblStatus.Text)
             Assert.AreEqual("In ascolto su porta TCP...", Main.txtAutoStatus.Text)

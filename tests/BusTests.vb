@@ -22,7 +22,12 @@ Public Class BusTests
     <Test, Order(1)>
     Public Sub Com_port_closes_and_opens_from_the_menu()
         Assert.IsTrue(Main.serialPort.IsOpen, "AutoOpenCom opens it at the start")
+        ' The answer of device 2 arrives while the window is busy, and the port is closed before it is handled.
+        code_packet_to_send(2, 1, 63, 0)
+        Threading.Thread.Sleep(200)
         Main.ChiudiPortaCOMToolStripMenuItem.PerformClick()
+        Assert.AreEqual("Porta COM chiusa.", Main.lblStatus.Text)
+        Pump(100)
         Assert.IsFalse(Main.serialPort.IsOpen)
         Main.btnScan.PerformClick()
         Assert.AreEqual("Impossibile eseguire scansione device, porta COM chiusa!", Main.lblStatus.Text)

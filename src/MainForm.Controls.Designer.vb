@@ -44,7 +44,7 @@ Partial Class MainForm
     Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
     Friend WithEvents EsciToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tmrRoutine As System.Windows.Forms.Timer
-    Friend WithEvents StatisticheToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InformazioniAttivitàToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TabControl As System.Windows.Forms.TabControl
     Friend WithEvents TabIO As System.Windows.Forms.TabPage
     Friend WithEvents grpOut As System.Windows.Forms.GroupBox
@@ -56,7 +56,7 @@ Partial Class MainForm
     Friend WithEvents chkOutVal3 As System.Windows.Forms.CheckBox
     Friend WithEvents chkOutVal2 As System.Windows.Forms.CheckBox
     Friend WithEvents chkOutVal1 As System.Windows.Forms.CheckBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnOutImp As System.Windows.Forms.Button
     Friend WithEvents btnOut As System.Windows.Forms.Button
     Friend WithEvents btnInout As System.Windows.Forms.Button
     Public WithEvents grpIn As System.Windows.Forms.GroupBox

@@ -19,7 +19,7 @@ Partial Class MainForm
         Me.chkOutVal3 = New System.Windows.Forms.CheckBox
         Me.chkOutVal2 = New System.Windows.Forms.CheckBox
         Me.chkOutVal1 = New System.Windows.Forms.CheckBox
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.btnOutImp = New System.Windows.Forms.Button
         Me.btnOut = New System.Windows.Forms.Button
         Me.btnInout = New System.Windows.Forms.Button
         Me.grpIn = New System.Windows.Forms.GroupBox
@@ -87,9 +87,9 @@ Partial Class MainForm
         Me.ManualeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.AttivitàBroadcastToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ConversioneSensoriToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ConversioneToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.InvioDataOraToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.InformazioniAttivitàToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.StatisticheToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.StatisticheToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.VisualizzaLogToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CancellaLogToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.GestioneToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -195,7 +195,7 @@ Partial Class MainForm
         Me.grpOut.Controls.Add(Me.chkOutVal3)
         Me.grpOut.Controls.Add(Me.chkOutVal2)
         Me.grpOut.Controls.Add(Me.chkOutVal1)
-        Me.grpOut.Controls.Add(Me.Button1)
+        Me.grpOut.Controls.Add(Me.btnOutImp)
         Me.grpOut.Controls.Add(Me.btnOut)
         Me.grpOut.Controls.Add(Me.btnInout)
         Me.grpOut.Enabled = False
@@ -286,14 +286,14 @@ Partial Class MainForm
         Me.chkOutVal1.Text = "1"
         Me.chkOutVal1.UseVisualStyleBackColor = True
         '
-        'Button1
+        'btnOutImp
         '
-        Me.Button1.Location = New System.Drawing.Point(387, 15)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(79, 22)
-        Me.Button1.TabIndex = 24
-        Me.Button1.Text = "Imposta uscite"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnOutImp.Location = New System.Drawing.Point(387, 15)
+        Me.btnOutImp.Name = "btnOutImp"
+        Me.btnOutImp.Size = New System.Drawing.Size(79, 22)
+        Me.btnOutImp.TabIndex = 24
+        Me.btnOutImp.Text = "Imposta uscite"
+        Me.btnOutImp.UseVisualStyleBackColor = True
         '
         'btnOut
         '
@@ -902,7 +902,7 @@ Partial Class MainForm
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ModalitàToolStripMenuItem, Me.AttivitàBroadcastToolStripMenuItem, Me.StatisticheToolStripMenuItem, Me.GestioneToolStripMenuItem, Me.MinimizzaToolStripMenuItem, Me.EsciToolStripMenuItem, Me.ToolStripMenuItem1})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ModalitàToolStripMenuItem, Me.AttivitàBroadcastToolStripMenuItem, Me.InformazioniAttivitàToolStripMenuItem, Me.GestioneToolStripMenuItem, Me.MinimizzaToolStripMenuItem, Me.EsciToolStripMenuItem, Me.ToolStripMenuItem1})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(746, 24)
@@ -930,7 +930,7 @@ Partial Class MainForm
         '
         'AttivitàBroadcastToolStripMenuItem
         '
-        Me.AttivitàBroadcastToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ConversioneSensoriToolStripMenuItem, Me.ConversioneToolStripMenuItem})
+        Me.AttivitàBroadcastToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ConversioneSensoriToolStripMenuItem, Me.InvioDataOraToolStripMenuItem})
         Me.AttivitàBroadcastToolStripMenuItem.Name = "AttivitàBroadcastToolStripMenuItem"
         Me.AttivitàBroadcastToolStripMenuItem.Size = New System.Drawing.Size(112, 20)
         Me.AttivitàBroadcastToolStripMenuItem.Text = "Attività Broadcast"
@@ -941,24 +941,24 @@ Partial Class MainForm
         Me.ConversioneSensoriToolStripMenuItem.Size = New System.Drawing.Size(180, 22)
         Me.ConversioneSensoriToolStripMenuItem.Text = "Conversione sensori"
         '
-        'ConversioneToolStripMenuItem
+        'InvioDataOraToolStripMenuItem
         '
-        Me.ConversioneToolStripMenuItem.Name = "ConversioneToolStripMenuItem"
-        Me.ConversioneToolStripMenuItem.Size = New System.Drawing.Size(180, 22)
-        Me.ConversioneToolStripMenuItem.Text = "Invio data e ora"
+        Me.InvioDataOraToolStripMenuItem.Name = "InvioDataOraToolStripMenuItem"
+        Me.InvioDataOraToolStripMenuItem.Size = New System.Drawing.Size(180, 22)
+        Me.InvioDataOraToolStripMenuItem.Text = "Invio data e ora"
+        '
+        'InformazioniAttivitàToolStripMenuItem
+        '
+        Me.InformazioniAttivitàToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StatisticheToolStripMenuItem, Me.VisualizzaLogToolStripMenuItem, Me.CancellaLogToolStripMenuItem})
+        Me.InformazioniAttivitàToolStripMenuItem.Name = "InformazioniAttivitàToolStripMenuItem"
+        Me.InformazioniAttivitàToolStripMenuItem.Size = New System.Drawing.Size(125, 20)
+        Me.InformazioniAttivitàToolStripMenuItem.Text = "&Informazioni attività"
         '
         'StatisticheToolStripMenuItem
         '
-        Me.StatisticheToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StatisticheToolStripMenuItem1, Me.VisualizzaLogToolStripMenuItem, Me.CancellaLogToolStripMenuItem})
         Me.StatisticheToolStripMenuItem.Name = "StatisticheToolStripMenuItem"
-        Me.StatisticheToolStripMenuItem.Size = New System.Drawing.Size(125, 20)
-        Me.StatisticheToolStripMenuItem.Text = "&Informazioni attività"
-        '
-        'StatisticheToolStripMenuItem1
-        '
-        Me.StatisticheToolStripMenuItem1.Name = "StatisticheToolStripMenuItem1"
-        Me.StatisticheToolStripMenuItem1.Size = New System.Drawing.Size(144, 22)
-        Me.StatisticheToolStripMenuItem1.Text = "&Statistiche"
+        Me.StatisticheToolStripMenuItem.Size = New System.Drawing.Size(144, 22)
+        Me.StatisticheToolStripMenuItem.Text = "&Statistiche"
         '
         'VisualizzaLogToolStripMenuItem
         '

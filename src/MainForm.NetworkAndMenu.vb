@@ -130,7 +130,7 @@ Partial Public Class MainForm
     End Sub
 
     ' -------------- gestione evento di uscita ------------------------
-    Sub close_Click(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Sub MainForm_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
         ' funzione chiamata quando si cerca di chiudere la form con la "X"
         ' l'evento "e.cancel" anripugna la funzione coninua, invece se "false" la chiude
@@ -198,11 +198,11 @@ Partial Public Class MainForm
     Private stat_day As Date = Today
 
     Private Sub tmrRoutine_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrRoutine.Tick
-        Dim myTIme As Date = Today
+        Dim current_day As Date = Today
 
         'se è cominciato un nuovo giorno (mezzanotte passata)
-        If myTIme <> stat_day Then
-            stat_day = myTIme
+        If current_day <> stat_day Then
+            stat_day = current_day
             If My.Settings.daily_stat = True Then
                 write_eventlog("Statistiche giorno precedente: Operazioni totali " & operation_count & _
                                ", Esito positivo " & correct_packet_count & _
@@ -215,7 +215,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub StatisticheToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatisticheToolStripMenuItem.Click
+    Private Sub InformazioniAttivitàToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InformazioniAttivitàToolStripMenuItem.Click
 
     End Sub
 
@@ -223,11 +223,11 @@ Partial Public Class MainForm
         code_packet_to_send(255, 50, 63, 0) 'comando di conversione in broadcast
     End Sub
 
-    Private Sub ConversioneToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConversioneToolStripMenuItem.Click
+    Private Sub InvioDataOraToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InvioDataOraToolStripMenuItem.Click
         Send_TimeAndDate_in_broadcast() 'manda data e ora in broadcast
     End Sub
 
-    Private Sub StatisticheToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatisticheToolStripMenuItem1.Click
+    Private Sub StatisticheToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatisticheToolStripMenuItem.Click
         StatForm.Show()
     End Sub
 

@@ -209,13 +209,13 @@ Partial Public Class MainForm
                             If tcp_net_connected Then
                                 send_net_data("RDIMPCAMERA_" + Str(Active_address) + "_" + Str(imp_value_2) + "_READOK")
                             Else
-                                updateImpCameraCeck()
+                                updateImpCameraCheck()
                             End If
                         ElseIf imp_value_1 = 2 Then
                             If tcp_net_connected Then
                                 send_net_data("WRIMPCAMERA_" + Str(Active_address) + "_" + Str(imp_value_2) + "_OK")
                             Else
-                                updateImpCameraCeck()
+                                updateImpCameraCheck()
                             End If
                         ElseIf imp_value_1 = 10 Then
                             If tcp_net_connected Then
@@ -307,7 +307,7 @@ Partial Public Class MainForm
 #End Region
 
 #Region "Pulsanti di comando"
-    Public Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdcAc.Click
+    Public Sub btnAdcAc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdcAc.Click
         ' The command code passed to code_packet_to_send matches the Case in timeout_data_Tick
         ' that handles its answer. 13, 14 and 15 are ADC requests, and 20, 21 and 22 are
         ' temperature requests.
@@ -319,7 +319,7 @@ Partial Public Class MainForm
     Public Sub btnTemp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTemp.Click
         code_packet_to_send(Active_address, 20, &H3F, 0)
     End Sub
-    Public Sub ricTbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTempRic.Click
+    Public Sub btnTempRic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTempRic.Click
         code_packet_to_send(Active_address, 21, &H3F, 0)
     End Sub
     Public Sub btnSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -368,7 +368,7 @@ Partial Public Class MainForm
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         code_packet_to_send(Active_address, 18, &H3F, 0)
     End Sub
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTempLast.Click
+    Private Sub btnTempLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTempLast.Click
         code_packet_to_send(Active_address, 22, &H3F, 0)
     End Sub
     Private Sub btnOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOut.Click
@@ -380,7 +380,7 @@ Partial Public Class MainForm
     Private Sub btnAdcLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdcLast.Click
         code_packet_to_send(Active_address, 15, &H3F, 0)
     End Sub
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnOutImp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOutImp.Click
         code_packet_to_send(Active_address, 18, &H3F, 0)
     End Sub
     Private Sub btnRegHL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegHL.Click
@@ -512,7 +512,7 @@ Partial Public Class MainForm
     ''' Bit 0 of imp_value_2 is home search, bit 1 is motor free and bit 2 is auto save. Higher bits
     ''' are not shown.
     ''' </summary>
-    Public Sub updateImpCameraCeck()
+    Public Sub updateImpCameraCheck()
         If imp_value_2 And 1 Then
             chkCameraSearchHome.Checked = True
         Else

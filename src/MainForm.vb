@@ -41,8 +41,8 @@ Partial Public Class MainForm
     Friend WithEvents nupAbsPosMotor As System.Windows.Forms.NumericUpDown
     Friend WithEvents AttivitàBroadcastToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ConversioneSensoriToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ConversioneToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents StatisticheToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InvioDataOraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatisticheToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents VisualizzaLogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CancellaLogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 

@@ -5,7 +5,7 @@ Public Class OutImp
     Dim delay_pulse As Byte
     Dim risp_msgbox As Byte
 
-    Private Sub Imp_out_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub OutImp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' These values stay unchanged while the dialog is open, so reset and change detection both
         ' compare against them.

@@ -139,7 +139,7 @@ Public Class Registri_HL
     '*********************************************************************************************************
     ' routine di update
     '*********************************************************************************************************
-    Private Sub brnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
+    Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         ' This only sends the read request. The boxes change only when update_data_form runs with
         ' new imp_value_1 and imp_value_2.
         Utility_class.code_packet_to_send( _

@@ -2,7 +2,7 @@ Imports System.IO
 
 Public Class Utility_class
 
-    Public Shared chk_low, chk_hi, checksum, calcolated_checksum, flag_zero_byte_1, flag_zero_byte_2, checksum_send, _
+    Public Shared chk_low, chk_hi, checksum, calculated_checksum, flag_zero_byte_1, flag_zero_byte_2, checksum_send, _
     type_to_send, data_to_send_1, data_to_send_2, address_master_send As Byte
     Public Shared data_to_send_compose(10) As Byte
 
@@ -36,8 +36,8 @@ Public Class Utility_class
             flag_zero_byte_1 = (array_in(3) And &H1)
             flag_zero_byte_2 = (array_in(3) And &H2) \ &H2
             ' Adesso calcolo chksum per confronto!
-            calcolated_checksum = array_in(1) Xor array_in(2) Xor array_in(3) Xor array_in(4) Xor array_in(5)
-            If calcolated_checksum = checksum Then
+            calculated_checksum = array_in(1) Xor array_in(2) Xor array_in(3) Xor array_in(4) Xor array_in(5)
+            If calculated_checksum = checksum Then
                 correct_data = True
                 address_ric = array_in(1)
                 address_slave = array_in(2)
@@ -224,18 +224,18 @@ Public Class Utility_class
         End If
     End Sub
 
-    Public Shared Sub decode_net_data(ByRef data_recived_from_net As String)
+    Public Shared Sub decode_net_data(ByRef data_received_from_net As String)
         Dim str_to_submit() As String
         ' Invio conferma ricezione comando!
         Try
             ' The handshake is answered even while an operation is pending.
-            If data_recived_from_net = "CLI_CON_OK" Then
+            If data_received_from_net = "CLI_CON_OK" Then
                 MainForm.send_net_data("SRV_CON_OK")
             ElseIf Not MainForm.timeout_data.Enabled And Not MainForm.Delay_ReRequest.Enabled Then
                 ' Field 1 is the slave address, and fields 2-3 are data. Missing fields, or
                 ' numbers above 255 that cannot fit in a Byte, raise an exception, which is
                 ' answered with COMMAND_ERROR.
-                str_to_submit = data_recived_from_net.Split("_"c)
+                str_to_submit = data_received_from_net.Split("_"c)
                 Select Case str_to_submit(0) ' Differenziazione casi
                     Case "PRESENCE"
                         code_packet_to_send(Val(str_to_submit(1)), &H1, &H3F, 0)

@@ -108,7 +108,7 @@ Public Class BusTests
     <Test, Order(7)>
     Public Sub Pulse_outputs_are_written_after_confirmation_and_read_back()
         Connect("2 I/O device")
-        Click(Main.Button1)
+        Click(Main.btnOutImp)
         Dim imp As OutImp = Program.MyProject.Forms.OutImp
         Assert.IsTrue(imp.Visible)
         imp.chkPulOut2.Checked = True
@@ -119,7 +119,7 @@ Public Class BusTests
         Dim done As New MessageBoxAnswer(DialogResult.OK)
         Assert.AreEqual("Nuovo valore registro scritto correttamente.", done.Answered())
         WaitFor(Function() Not imp.Visible, "OutImp to close")
-        Click(Main.Button1)
+        Click(Main.btnOutImp)
         imp = Program.MyProject.Forms.OutImp
         Assert.IsTrue(imp.chkPulOut2.Checked AndAlso Not imp.chkPulOut1.Checked)
         Assert.AreEqual(7D, imp.nupDelay.Value)
@@ -186,7 +186,7 @@ Public Class BusTests
 
     <Test, Order(11)>
     Public Sub Date_and_time_broadcast_ends_with_the_year_high_bits_and_leap_position()
-        Main.ConversioneToolStripMenuItem.PerformClick()
+        Main.InvioDataOraToolStripMenuItem.PerformClick()
         Dim year As Integer = Date.Now.Year
         Assert.AreEqual(59 * 4, Utility_class.data_to_send_compose(3))
         Assert.AreEqual(7, Utility_class.data_to_send_compose(4))

@@ -41,7 +41,7 @@ Public Class WindowTests
     Public Sub Statistics_show_the_counters_and_follow_their_change()
         MainForm.operation_count = 5
         MainForm.error_packet_count = 2
-        Main.StatisticheToolStripMenuItem1.PerformClick()
+        Main.StatisticheToolStripMenuItem.PerformClick()
         Dim stat As StatForm = Program.MyProject.Forms.StatForm
         Assert.AreEqual(" 5", stat.lblOpTotVal.Text)
         Assert.AreEqual(" 2", stat.lblOpErrValue.Text)

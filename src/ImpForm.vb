@@ -8,8 +8,7 @@ Public Class ImpForm
     Private Sub ImpForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MainForm.CloseComm()
         Dim cont As Integer
-        Dim bool_show_mult As Boolean = False
-        Mainform_show(bool_show_mult) 'prevengo più ripetizioni della stessa chiamata
+        Mainform_show(False)
         For cont = 0 To My.Computer.Ports.SerialPortNames.Count - 1
             ccbCOMimp.Items.Add(My.Computer.Ports.SerialPortNames(cont))
         Next
@@ -46,8 +45,7 @@ Public Class ImpForm
         If My.Settings.AutoOpenCom Then
             MainForm.ApriPortaCOMToolStripMenuItem.PerformClick()
         End If
-        Dim bool_show_mult As Boolean = True
-        Mainform_show(bool_show_mult)
+        Mainform_show(True)
         Me.Close()
     End Sub
 End Class

@@ -153,7 +153,7 @@ Partial Public Class MainForm
 
 
     Private Sub btnImpPosAbs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImpPosAbs.Click
-        code_packet_to_send(Active_address, 23, CByte(Val(nupAbsPosMotor.Value)), 0) 'pacchetto trasmissione
+        code_packet_to_send(Active_address, 23, CByte(nupAbsPosMotor.Value), 0) 'pacchetto trasmissione
     End Sub
 
     Private Sub btnMotorAcq_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMotorAcq.Click
@@ -161,11 +161,11 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub btnMotorIncPos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMotorIncPos.Click
-        code_packet_to_send(Active_address, 24, 1, CByte(Val(nupIncPosMotor.Value))) 'pacchetto trasmissione
+        code_packet_to_send(Active_address, 24, 1, CByte(nupIncPosMotor.Value)) 'pacchetto trasmissione
     End Sub
 
     Private Sub btnMotorIncNeg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMotorIncNeg.Click
-        code_packet_to_send(Active_address, 24, 2, CByte(Val(nupIncPosMotor.Value))) 'pacchetto trasmissione
+        code_packet_to_send(Active_address, 24, 2, CByte(nupIncPosMotor.Value)) 'pacchetto trasmissione
     End Sub
 
     Private Sub btnReadImpCamera_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReadImpCamera.Click

@@ -187,19 +187,19 @@ Partial Public Class MainForm
                         If tcp_net_connected Then
                             send_net_data("ABSPOSCAMERA_" + Str(Active_address) + "_" + Str(imp_value_1) + "_" + Str(imp_value_2) + "_OK")
                         Else
-                            nupAbsPosMotor.Value = Str(imp_value_1)
+                            nupAbsPosMotor.Value = imp_value_1
                         End If
                     Case 25
                         If tcp_net_connected Then
                             send_net_data("RDPOSCAMERA_" + Str(Active_address) + "_" + Str(imp_value_1) + "_" + Str(imp_value_2) + "_READOK")
                         Else
-                            nupAbsPosMotor.Value = Str(imp_value_1)
+                            nupAbsPosMotor.Value = imp_value_1
                         End If
                     Case 24
                         If tcp_net_connected Then
                             send_net_data("INCPOSCAMERA_" + Str(Active_address) + "_" + Str(imp_value_1) + "_" + Str(imp_value_2) + "_OK")
                         Else
-                            nupIncPosMotor.Value = Str(imp_value_2)
+                            nupIncPosMotor.Value = imp_value_2
                         End If
                     Case 26
                         ' imp_value_1 selects the camera sub-command: 1 is read and 2 is write,
@@ -221,13 +221,13 @@ Partial Public Class MainForm
                             If tcp_net_connected Then
                                 send_net_data("RSTMEMPOSCAMERA_" + Str(Active_address) + "_" + Str(imp_value_2) + "_OK")
                             Else
-                                nupCameraMemIndex.Value = Str(imp_value_2)
+                                nupCameraMemIndex.Value = imp_value_2
                             End If
                         ElseIf imp_value_1 = 11 Then
                             If tcp_net_connected Then
                                 send_net_data("ADDMEMPOSCAMERA_" + Str(Active_address) + "_" + Str(imp_value_2) + "_OK")
                             Else
-                                nupCameraMemIndex.Value = Str(imp_value_2)
+                                nupCameraMemIndex.Value = imp_value_2
                             End If
                         End If
                     ' Case 63 is an error answer from the device. error_code picks the message.

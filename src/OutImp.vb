@@ -15,7 +15,7 @@ Public Class OutImp
       
 
         ' nupDelay spans 0 to 255, so any Byte delay fits without a range error.
-        nupDelay.Value = CInt(delay_pulse)
+        nupDelay.Value = delay_pulse
 
 
         view_state_on_checkbox()
@@ -30,7 +30,7 @@ Public Class OutImp
         read_checkbox_state()
         ' Sends only when the mask or the delay differs from the values taken at load. With
         ' nothing changed, the dialog just closes.
-        If write_pulse_byte_data <> read_pulse_byte_data Or CInt(delay_pulse) <> nupDelay.Value Then
+        If write_pulse_byte_data <> read_pulse_byte_data Or delay_pulse <> nupDelay.Value Then
 
             risp_msgbox = MsgBox("Sicuro di voler salvare il nuovo stato nel registro del device?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Salvare il nuovo registro?")
 
@@ -173,7 +173,7 @@ Public Class OutImp
     Private Sub btnReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReset.Click
 
         view_state_on_checkbox()
-        nupDelay.Value = CInt(delay_pulse)
+        nupDelay.Value = delay_pulse
 
     End Sub
 End Class

@@ -49,11 +49,11 @@ Public Class SearchForm
             Call Utility_class.code_packet_to_send(search_index, &H1, 63, 0)       'Richiesta trasmissione del tipo di slave
             ' The value always stays within the bar's Maximum of 254.
             prgOperation.Value = search_index                                       'Aggiorna la progress bar
-            lblIndex.Text() = search_index & "/254"
+            lblIndex.Text = search_index & "/254"
             search_index += 1
             tmrSearchDelay.Start()
         Else
-            lblIndex.Text() = "Ricerca completata"
+            lblIndex.Text = "Ricerca completata"
             tmrClose.Start()
         End If
     End Sub

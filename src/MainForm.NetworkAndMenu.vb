@@ -12,20 +12,6 @@ Partial Public Class MainForm
 
     Public Delegate Sub myDelegate() 'definisco un nuovo oggetto delegate
 
-    ' ------ Controlli ----------
-
-    ' ------ Costanti e variabili ----------
-
-    ' Costanti file esterni
-
-    ' Impianto clima
-
-    ' Gestione trasmissione/ricezione dati corretti/errati
-
-    ' Acquisizione variabili al form di chiusura / autoplay file
-
-    ' Server TCP
-
     ' ------- ROUTINES --------------
 
 
@@ -34,7 +20,7 @@ Partial Public Class MainForm
         ' Invia i dati sulla rete
         Try
             If Not String.IsNullOrEmpty(data_to_send) Then
-                Dim buffer As [Byte]() = Encoding.UTF8.GetBytes(data_to_send)
+                Dim buffer As Byte() = Encoding.UTF8.GetBytes(data_to_send)
                 net_stream.Write(buffer, 0, buffer.Length)
             End If
         Catch
